@@ -17,13 +17,11 @@ Public Class EditorTests
 	End Sub
 
 	Public Sub Dispose() Implements IDisposable.Dispose
+		Answer("Yes")	'Closing asks first where changes are not saved
+		If Not editor.IsDisposed Then editor.Close()
 		For Each timer In answering
 			timer.Dispose()
 		Next
-		If Not editor.IsDisposed Then
-			If editor.btnWrite.Enabled Then Answer("Yes")
-			editor.Close()
-		End If
 		Directory.Delete(dir, True)
 	End Sub
 
@@ -104,6 +102,9 @@ Public Class EditorTests
 		Assert.Equal("16", editor.lblMap.Text)
 		Assert.Same(editor.picStar.Image, Tile(50).Image)
 		Assert.Null(Tile(35).Image)
+		editor.btnBack.PerformClick()
+		editor.btnNext.PerformClick()
+		Assert.Equal("16", editor.lblMap.Text)
 		editor.btnNext.PerformClick()
 		Assert.Equal("1", editor.lblMap.Text)
 		Assert.Same(editor.picStar.Image, Tile(35).Image)
