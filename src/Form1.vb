@@ -123,6 +123,13 @@ Public Class Form1
 			Return False
 		End Try
 
+		' The 16 maps end at byte 24059 + 187 * 16, so a shorter file cannot be drawn or edited.
+		If fs.Length < 24059 + 187 * 16 Then
+			fs.Close()
+			MessageBox.Show("Error - File too short to hold the maps: " & file_name, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+			Return False
+		End If
+
 		' buffer holds the whole file, so WriteFile rewrites all of pango.exe from it, not just
 		' the map bytes.
 		ReDim buffer(fs.Length - 1)
@@ -376,8 +383,8 @@ Public Class Form1
 		End If
 		OpenFileDialog1.FileName = ""
 		If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK And Not String.IsNullOrEmpty(OpenFileDialog1.FileName) Then
-			strFileName = OpenFileDialog1.FileName
-			If ReadFile(strFileName) Then
+			If ReadFile(OpenFileDialog1.FileName) Then
+				strFileName = OpenFileDialog1.FileName
 				intMap = 1
 				Call DrawMap(intMap)
 				Connected = True

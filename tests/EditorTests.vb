@@ -60,6 +60,13 @@ Public Class EditorTests
 		Return CType(editor.Controls("picBlock" & index.ToString("000")), Label)
 	End Function
 
+	'Writes a pango.exe, in a folder of its own, that ends before the last map
+	Private Function Truncated(ByVal bytes As Byte()) As String
+		Dim pango = Path.Combine(Directory.CreateDirectory(Path.Combine(dir, "truncated")).FullName, "pango.exe")
+		File.WriteAllBytes(pango, bytes.Take(MapStart + 187 * 15).ToArray())
+		Return pango
+	End Function
+
 	Private Sub Connect()
 		Answer("Open", exe)
 		editor.btnConnect.PerformClick()
@@ -82,6 +89,12 @@ Public Class EditorTests
 		File.WriteAllBytes(exe, bytes)
 		Answer("Cancel")
 		editor.btnConnect.PerformClick()
+		Assert.False(editor.btnNext.Enabled)
+		'A file too short to hold the maps is refused with an error
+		Answer("Open", Truncated(bytes))
+		Answer("OK")
+		editor.btnConnect.PerformClick()
+		Assert.Equal("Error", dialog.Text)
 		Assert.False(editor.btnNext.Enabled)
 
 		Connect()
@@ -147,6 +160,11 @@ Public Class EditorTests
 		editor.btnNext.PerformClick()
 		Click("picStar_MouseClick", editor.picStar, MouseButtons.Left)
 		Click("picClick", Tile(44), MouseButtons.Left)
+		'A refused file leaves Save writing to the file connected before it
+		Answer("Yes")
+		Answer("Open", Truncated(expected))
+		Answer("OK")
+		editor.btnConnect.PerformClick()
 		editor.btnWrite.PerformClick()
 		expected(MapStart + 187 + 44) = 3
 		Assert.Equal(expected, File.ReadAllBytes(exe))
