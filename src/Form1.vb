@@ -444,7 +444,7 @@ Public Class Form1
 
 	'Load map from file
 	Private Sub btnLoadMap_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLoadMap.Click
-		Dim sr As System.IO.StreamReader
+		Dim sr As System.IO.StreamReader = Nothing
 		Dim i As Integer
 		Dim c As String
 		Dim intC As Integer
@@ -459,10 +459,11 @@ Public Class Form1
 		Try
 			i = 0
 			sr = File.OpenText(diagOpenMap.FileName)
-			While Not sr.EndOfStream
+			' Reading stops after the map's 187 tiles, so later characters never reach the next map.
+			While Not sr.EndOfStream And i < 187
 				' Each character is converted on its own as one tile, so only the digits 0 to 9
 				' load; any other character throws, the error is shown and tiles read before it
-				' stay written.
+				' stay written and are drawn.
 				c = ChrW(sr.Read())
 				intC = Convert.ToInt32(c)
 				buffer(i + 24059 + (187 * (intMap - 1))) = Convert.ToByte(intC)
@@ -471,7 +472,8 @@ Public Class Form1
 			sr.Close()
 		Catch ex As Exception
 			MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-			Exit Sub
+			If sr IsNot Nothing Then sr.Close()
+			If i = 0 Then Exit Sub
 		End Try
 
 		DoUnsaved()

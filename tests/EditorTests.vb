@@ -224,7 +224,7 @@ Public Class EditorTests
 	<Fact>
 	Public Sub LoadMapReadsDigitsAndStopsAtOtherCharacters()
 		Dim map = Path.Combine(dir, "map.pmf")
-		File.WriteAllText(map, "13" & New String("2"c, 185))
+		File.WriteAllText(map, "13" & New String("2"c, 185) & "3")
 		Connect()
 		Answer("Open", map)
 		editor.btnLoadMap.PerformClick()
@@ -232,6 +232,10 @@ Public Class EditorTests
 		Assert.Same(editor.picStar.Image, Tile(1).Image)
 		Assert.Equal(Color.Red, Tile(186).BackColor)
 		Assert.True(editor.btnWrite.Enabled)
+		'Digits past the map's 187 tiles leave the next map as it was
+		editor.btnNext.PerformClick()
+		Assert.Null(Tile(0).Image)
+		editor.btnBack.PerformClick()
 
 		File.WriteAllText(map, "31x0")
 		Answer("Open", map)
