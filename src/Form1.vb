@@ -333,6 +333,8 @@ Public Class Form1
 		'Confirm exit
 		If Unsaved Then
 			If MessageBox.Show("Warning: Your changes have not been saved. Would you like to exit?", "Changes Not Saved", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) <> Windows.Forms.DialogResult.Yes Then Exit Sub
+			' Confirmed here, so Form1_FormClosing does not ask a second time.
+			Unsaved = False
 		End If
 		Me.Close()
 	End Sub

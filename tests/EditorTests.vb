@@ -291,7 +291,6 @@ Public Class EditorTests
 		editor.btnExit.PerformClick()
 		Assert.False(editor.IsDisposed)
 		Answer("Yes")
-		Answer("Yes")
 		editor.btnExit.PerformClick()
 		Assert.True(editor.IsDisposed)
 
