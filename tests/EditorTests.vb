@@ -67,6 +67,14 @@ Public Class EditorTests
 		Return pango
 	End Function
 
+	'Picks file in the dialog that button opens, and answers the error the editor shows for it
+	Private Sub PickRefused(ByVal button As Button, ByVal file As String)
+		Answer("Open", file)
+		Answer("OK")
+		button.PerformClick()
+		Assert.Equal("Error", dialog.Text)
+	End Sub
+
 	Private Sub Connect()
 		Answer("Open", exe)
 		editor.btnConnect.PerformClick()
@@ -91,10 +99,7 @@ Public Class EditorTests
 		editor.btnConnect.PerformClick()
 		Assert.False(editor.btnNext.Enabled)
 		'A file too short to hold the maps is refused with an error
-		Answer("Open", Truncated(bytes))
-		Answer("OK")
-		editor.btnConnect.PerformClick()
-		Assert.Equal("Error", dialog.Text)
+		PickRefused(editor.btnConnect, Truncated(bytes))
 		Assert.False(editor.btnNext.Enabled)
 
 		Connect()
@@ -162,9 +167,7 @@ Public Class EditorTests
 		Click("picClick", Tile(44), MouseButtons.Left)
 		'A refused file leaves Save writing to the file connected before it
 		Answer("Yes")
-		Answer("Open", Truncated(expected))
-		Answer("OK")
-		editor.btnConnect.PerformClick()
+		PickRefused(editor.btnConnect, Truncated(expected))
 		editor.btnWrite.PerformClick()
 		expected(MapStart + 187 + 44) = 3
 		Assert.Equal(expected, File.ReadAllBytes(exe))
@@ -238,10 +241,7 @@ Public Class EditorTests
 		editor.btnBack.PerformClick()
 
 		File.WriteAllText(map, "31x0")
-		Answer("Open", map)
-		Answer("OK")
-		editor.btnLoadMap.PerformClick()
-		Assert.Equal("Error", dialog.Text)
+		PickRefused(editor.btnLoadMap, map)
 		editor.btnNext.PerformClick()
 		editor.btnBack.PerformClick()
 		Assert.Same(editor.picStar.Image, Tile(0).Image)
