@@ -319,7 +319,7 @@ Public Class Form1
 	End Sub
 
 	'SaveButton (Top) -- writes the buffer back to pango.exe
-	Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWrite.Click
+	Private Sub btnWrite_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWrite.Click
 		WriteFile(strFileName)
 	End Sub
 
@@ -424,7 +424,7 @@ Public Class Form1
 	End Sub
 
 	'Save map to file
-	Private Sub btnSave_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
+	Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
 		Dim sw As StreamWriter
 		Dim i As Integer
 
