@@ -18,7 +18,7 @@ Public Class frmAbout
         End If
 
         ' N2 gives two decimals in the current culture, e.g. "v1.00".
-        lblVersion.Text = "v" + 1L.ToString("N2") + vbCrLf + "4/14/10"
+        lblVersion.Text = "v" + Form1._VERSION.ToString("N2") + vbCrLf + "4/14/10"
         Me.Width += SystemInformation.FrameBorderSize.Width
         timerAni.Enabled = True
     End Sub
