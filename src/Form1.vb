@@ -152,7 +152,7 @@ Public Class Form1
 				Return False
 			End Try
 		Else
-			MessageBox.Show("Error - File not found: " & file_name.ToString, "File Not Found", MessageBoxButtons.OK, MessageBoxIcon.Error)
+			MessageBox.Show("Error - File not found: " & file_name, "File Not Found", MessageBoxButtons.OK, MessageBoxIcon.Error)
 			Exit Function
 		End If
 
