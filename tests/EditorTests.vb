@@ -1,5 +1,5 @@
-'One short test a job of the editor, used through Form1's own buttons on copies of stubs/pango.exe.
-' The jobs open modal dialogs, so Answer starts a timer that answers them as a user would.
+'Tests of what the editor does, used through Form1's own buttons on copies of stubs/pango.exe.
+' The buttons open modal dialogs, so Answer starts a timer that answers them as a user would.
 Public Class EditorTests
 	Implements IDisposable
 
